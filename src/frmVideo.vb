@@ -1,0 +1,7 @@
+'---Form Containing The Video Player---
+''' <summary>
+''' The player fills this resizable window; all setup lives in the designer part.
+''' </summary>
+Public Class frmVideo
+
+End Class
