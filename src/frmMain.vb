@@ -68,7 +68,29 @@ Public Class frmMain
     End Sub
 
 
+    Private Sub ff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ff.Click
+
+        Player.Ctlcontrols.fastForward()
+
+    End Sub
+
+    Private Sub rewind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rewind.Click
+
+        Player.Ctlcontrols.fastReverse()
+
+    End Sub
+
     Private Sub save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles save.Click
+
+        If filename <> "" Then
+            Dim result As New DialogResult
+
+            SaveFile.FileName = Path.GetFileName(filename)
+            result = SaveFile.ShowDialog
+            If result <> (DialogResult.Cancel) Then
+                File.Copy(filename, SaveFile.FileName, True)
+            End If
+        End If
 
     End Sub
 End Class
