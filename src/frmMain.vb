@@ -32,9 +32,9 @@ Public Class frmMain
 
             ' Other extensions start nothing, but filename already holds the new path, so a later
             ' Play click loads it into the embedded player.
-            If Path.GetExtension(filename) = ".mp3" Then
+            If Path.GetExtension(filename).ToLower = ".mp3" Then
                 play_click(sender, e)
-            ElseIf Path.GetExtension(filename) = ".wmv" Then
+            ElseIf Path.GetExtension(filename).ToLower = ".wmv" Then
 
                 ' Each video gets its own window; Pause and Stop here act only on the embedded
                 ' player.

@@ -80,13 +80,18 @@ Public Class FormTests
             Assert.Equal(WMPPlayState.wmppsPlaying, main.Player.playState)
             Assert.Equal("song.mp3", main.lblTitle.Text)
             Assert.Equal("Band Name", main.lblBand.Text)
+
+            Dim loud As String = NewFile("LOUD.MP3")
+            Answer(main.OpenFile, loud)
+            Click(main.open)
+            Assert.Equal(loud, main.Player.URL)
         End Using
     End Sub
 
     <Fact>
     Public Sub OpenPlaysEachVideoInAWindowOfItsOwn()
         Using main As New frmMain
-            Dim first As String = NewFile("first.wmv"), second As String = NewFile("second.wmv")
+            Dim first As String = NewFile("first.wmv"), second As String = NewFile("second.WMV")
             Answer(main.OpenFile, first)
             Click(main.open)
             Answer(main.OpenFile, second)
