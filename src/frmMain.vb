@@ -24,10 +24,7 @@ Public Class frmMain
 
     Private Sub open_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles open.Click
 
-        Dim result As New DialogResult
-
-        result = OpenFile.ShowDialog
-        If result <> (DialogResult.Cancel) Then
+        If OpenFile.ShowDialog <> DialogResult.Cancel Then
             filename = OpenFile.FileName
 
             ' Other extensions start nothing, but filename already holds the new path, so a later
@@ -83,11 +80,8 @@ Public Class frmMain
     Private Sub save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles save.Click
 
         If filename <> "" Then
-            Dim result As New DialogResult
-
             SaveFile.FileName = Path.GetFileName(filename)
-            result = SaveFile.ShowDialog
-            If result <> (DialogResult.Cancel) Then
+            If SaveFile.ShowDialog <> DialogResult.Cancel Then
                 File.Copy(filename, SaveFile.FileName, True)
             End If
         End If
